@@ -1,5 +1,5 @@
 Public Class BQ1
-    Inherits SmartGen.Common
+    Inherits NorleNix.Common
 
     Public Sub New(ByVal _Name As String, Optional ByVal ifSetContrName As Boolean = True)
         If ifSetContrName = True Then

@@ -1,4 +1,4 @@
-Imports SmartGen
+Imports NorleNix
 Public Class Frm_Delay
     Private Sub Frm_Delay_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         Call Linguister()

@@ -71,4 +71,7 @@ Partial Class frm_Adjust
     Friend WithEvents NumericUpDownUC2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDownUB2 As System.Windows.Forms.NumericUpDown
     Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+
+    Private Sub InitializeComponent()
+    End Sub
 End Class
