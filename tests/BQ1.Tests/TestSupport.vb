@@ -44,6 +44,20 @@ Public Module TestSupport
         Loop While Clock.ElapsedMilliseconds < Milliseconds
     End Sub
 
+    ''' <summary>Runs Action, which opens a modal T; Reply answers it once it is open.</summary>
+    Public Sub Answering(Of T As Form)(ByVal Action As Action, ByVal Reply As Action(Of T))
+        Using Replier As New Timer With {.Interval = 50}
+            AddHandler Replier.Tick, Sub()
+                                         Dim Dialog As T = Application.OpenForms.OfType(Of T).FirstOrDefault
+                                         If Dialog Is Nothing OrElse Not Dialog.Visible Then Return
+                                         Replier.Stop()
+                                         Reply(Dialog)
+                                     End Sub
+            Replier.Start()
+            Action()
+        End Using
+    End Sub
+
     ''' <summary>
     ''' Runs Action; each message box it shows is read and closed. Returns the texts, in order.
     ''' </summary>
