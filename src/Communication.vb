@@ -42,6 +42,10 @@ Module Communication
                 COM.DiscardInBuffer()
                 COM.Write(Request, 0, Request.Length)
                 If Addr = 0 Then
+                    ' Nothing answers a broadcast: the line stays silent while the frame goes out
+                    ' and 3.5 characters (11 bits each) after it, so the next frame is not
+                    ' taken as part of this one.
+                    Threading.Thread.Sleep(CInt(Math.Ceiling((Request.Length + 3.5) * 11000 / COM.BaudRate)))
                     Com_Err = False
                     Return True
                 End If
