@@ -1,6 +1,7 @@
 ' Stand-in for the controller: a Modbus RTU slave on one end of a pseudo-terminal pair, so that
 ' BQ1 can be run and tested without the device. It answers functions 1, 3, 5 and 6 from a register
-' and coil store seeded from a text file, and writes one log line per request on its output.
+' and coil store seeded from a text file. On its output it writes one line once it has opened the
+' device, then one log line per request, e.g. "addr 1 func 3 start 1000 count 9".
 '
 ' Usage: Controller <device path> <seed file> [slave address, default 1]
 '
@@ -22,6 +23,8 @@ Module Controller
 
         ' Every request that BQ1 sends is 8 bytes long, so frames are cut by length, not by timing.
         Using Line As New FileStream(Args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+            Console.WriteLine("controller {0} on {1}", SlaveAddr, Args(0))
+            Console.Out.Flush()
             Dim Pending As New List(Of Byte)
             Dim Buf(255) As Byte
             Do
