@@ -192,8 +192,8 @@ Public Class frmWatch
             SetLed(4, 9, PictureBox8, False)
             SetLed(4, 8, PictureBox10, False)
 
-            Label21.Text = GetDisplayStr(HXSCFX_C, HXSCFX_TW, HXSCFX_E, IIf(BitState(4, 10), 1, 0))
-            debugPrint("####################输出方向发生变化 1" & GetDisplayStr(HXSCFX_C, HXSCFX_TW, HXSCFX_E, IIf(BitState(4, 10), 1, 0)), False)
+            Label21.Text = GetDisplayStr(HXSCFX_C, HXSCFX_TW, HXSCFX_E, IIf(BitState(RealTimeByteData(4), 10), 1, 0))
+            debugPrint("####################输出方向发生变化 1" & GetDisplayStr(HXSCFX_C, HXSCFX_TW, HXSCFX_E, IIf(BitState(RealTimeByteData(4), 10), 1, 0)), False)
 
             '报警
             TmpList = New List(Of String)                                   '警告
@@ -270,7 +270,7 @@ Public Class frmWatch
     ''' Shared by both voltage lamps, and the text is chosen by the sender's name. Any other sender
     ''' gets an empty tooltip.
     ''' </summary>
-    Private Sub PicLed2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PicLed2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseEnter, PicLed2.MouseEnter
         Dim Str As String = ""
         Select Case sender.name
             Case PicLed1.Name
@@ -280,7 +280,7 @@ Public Class frmWatch
         End Select
         ToolTip1.SetToolTip(sender, Str)
     End Sub
-    Private Sub PicLed4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PicLed4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseLeave, PicLed2.MouseLeave
         ToolTip1.Hide(sender)
     End Sub
 
