@@ -49,6 +49,29 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ConfigurationReadAndWriteFromTheMenu()
+        Using Controller As New ControllerStandIn("register 1000 20 15 40 2 8 1 5 1 7")
+            Dim Texts As List(Of String) = MessageBoxes(Sub()
+                                                            Main.ReadConfigMenu.PerformClick()
+                                                            Pump(2000)
+                                                        End Sub)
+            Assert.Equal({Info(info_Text.读取配置完成)}, Texts)
+            Assert.True(Main.ToolStripTextBox4.Visible)
+            Assert.Equal("HAT553", Main.ToolStripTextBox4.Text)
+            Assert.StartsWith("BQ1 - HAT553", Main.Text)
+            Assert.Equal(20L, CType(Common.fr, Frm_Delay).EditConfig_1.CValue)
+
+            CType(Common.fr, Frm_Delay).EditConfig_1.CValue = 30
+            Texts = MessageBoxes(Sub()
+                                     Main.WriteConfigMenu.PerformClick()
+                                     Pump(2000)
+                                 End Sub)
+            Assert.Equal({Info(info_Text.模块配置写入完成)}, Texts)
+            Assert.Contains("addr 0 func 6 start 1000 value 30", Controller.Requests())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FilesFromTheMenuSaveAndOpen()
         Dim FileName As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".hgm")
         Try
