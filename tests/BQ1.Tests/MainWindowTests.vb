@@ -51,6 +51,9 @@ Public Class MainWindowTests
     <Fact>
     Public Sub ConfigurationReadAndWriteFromTheMenu()
         Using Controller As New ControllerStandIn("register 1000 20 15 40 2 8 1 5 1 7")
+            ' A request made while the line is down is dropped by the cycle, so the link comes first.
+            Pump(1000)
+            Assert.False(Common.Com_Err)
             Dim Texts As List(Of String) = MessageBoxes(Sub()
                                                             Main.ReadConfigMenu.PerformClick()
                                                             Pump(2000)
