@@ -120,7 +120,7 @@ Public Class Frm_MDI
     End Sub
 
     Private Function Caption(ByVal C As String, ByVal TW As String, ByVal E As String) As String
-        Return GetDisplayStr(New String() {C}, New String() {TW}, New String() {E}, 0)
+        Return LanguageTable({C}, {TW}, {E})(0)
     End Function
 
     Private Sub Linguister()

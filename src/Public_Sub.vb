@@ -11,16 +11,16 @@ Module Public_Sub
         Return ((Word >> Bit) And 1) = 1
     End Function
 
+    ''' <summary>The one of the three tables that is in the current language.</summary>
+    Public Function LanguageTable(ByVal C() As String, ByVal TW() As String, ByVal E() As String) As String()
+        If Language = _Language.Chinese Then Return C
+        If Language = _Language.TW Then Return TW
+        Return E
+    End Function
+
     ''' <summary>Entry Index of the table of the current language; "******" when that table lacks it.</summary>
     Public Function GetDisplayStr(ByVal C() As String, ByVal TW() As String, ByVal E() As String, ByVal Index As Long) As String
-        Dim Table() As String
-        If Language = _Language.Chinese Then
-            Table = C
-        ElseIf Language = _Language.TW Then
-            Table = TW
-        Else
-            Table = E
-        End If
+        Dim Table() As String = LanguageTable(C, TW, E)
         If Index < 0 OrElse Index > UBound(Table) Then Return "******"
         Return Table(Index)
     End Function

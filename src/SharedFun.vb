@@ -1,17 +1,9 @@
-Imports NorleNix.Common
-
 Module SharedFun
 
     ''' <summary>Fills Combo with the choices of the current language.</summary>
     Public Sub AddComboItem(ByVal Combo As ComboBox, ByVal C() As String, ByVal TW() As String, ByVal E() As String)
         Combo.Items.Clear()
-        If Language = _Language.Chinese Then
-            Combo.Items.AddRange(C)
-        ElseIf Language = _Language.TW Then
-            Combo.Items.AddRange(TW)
-        Else
-            Combo.Items.AddRange(E)
-        End If
+        Combo.Items.AddRange(LanguageTable(C, TW, E))
     End Sub
 
 End Module
