@@ -10,10 +10,7 @@ Public Class AdjustTests
     Private Adjust As frm_Adjust
 
     Public Sub New()
-        Main = StartProgram("HAT553LT")
-        Main.Timer1.Stop()
-        Common.Com_Err = False
-        Common.ComData_Err = False
+        Main = StartProgram("HAT553LT", Cycle:=False)
         Common.OperatePower = 1
         Main.ReloadTree()
         Adjust = OpenAdjust()
@@ -33,11 +30,6 @@ Public Class AdjustTests
         ' The restore button and the close put the remembered reference values back to 220/380.
         If Not Adjust.IsDisposed Then Adjust.Button50.PerformClick()
         ResetState()
-        Array.Clear(RealTimeData, 0, RealTimeData.Length)
-        Array.Clear(JZCSData, 0, JZCSData.Length)
-        ReDim JZDataBuf(0)
-        Common.ContrMonitorName = ""
-        Common.InitValue(0) = Nothing
     End Sub
 
     Private Function OpenAdjust() As frm_Adjust

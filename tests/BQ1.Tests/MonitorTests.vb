@@ -12,22 +12,11 @@ Public Class MonitorTests
     Private ReadOnly Grey As Drawing.Image = Global.BQ1.My.Resources.Gray_ULight
 
     Public Sub New()
-        Main = StartProgram()
-        ' No controller is attached here: the main window's cycle would set Com_Err on every step,
-        ' so it is stopped and the tests play its part.
-        Main.Timer1.Stop()
-        Common.Com_Err = False
-        Common.ComData_Err = False
-        Common.WorkNum = 0
+        ' No controller is attached here: the main window's cycle would set Com_Err on every step.
+        Main = StartProgram(Cycle:=False)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Array.Clear(RealTimeData, 0, RealTimeData.Length)
-        Array.Clear(RealTimeByteData, 0, RealTimeByteData.Length)
-        Common.ContrMonitorName = Common.InitValue(0)
-        Common.ContrMonitorHardVersion = ""
-        Common.ContrMonitorSofVersion = ""
-        Common.ContrMonitorSofVersionDate = ""
         ResetState()
     End Sub
 

@@ -19,10 +19,8 @@ Public Class SerialTests
     Private ReadOnly Controller As ControllerStandIn
 
     Public Sub New()
-        Main = StartProgram()
-        Main.Timer1.Stop()
+        Main = StartProgram(Cycle:=False)
         Controller = New ControllerStandIn(Seed)
-        Common.Com_Err = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

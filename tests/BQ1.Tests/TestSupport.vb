@@ -25,13 +25,24 @@ Public Module TestSupport
         Common.ComCmd = New Common._ComCmd
         Common.Cmd = New Common._Cmd
         Common.RemoteContorlFlag = 0
+        Array.Clear(RealTimeData, 0, RealTimeData.Length)
+        Array.Clear(RealTimeByteData, 0, RealTimeByteData.Length)
+        Array.Clear(JZCSData, 0, JZCSData.Length)
+        ReDim JZDataBuf(0)
+        Common.ContrMonitorHardVersion = ""
+        Common.ContrMonitorSofVersion = ""
+        Common.ContrMonitorSofVersionDate = ""
     End Sub
 
-    ''' <summary>Starts the program as its start does, with the main window shown.</summary>
-    Public Function StartProgram(Optional ByVal Model As String = "HAT553") As Frm_MDI
+    ''' <summary>
+    ''' Starts the program as its start does, with the main window shown. Without Cycle the main
+    ''' window's communication cycle is stopped before it runs, and the test plays its part.
+    ''' </summary>
+    Public Function StartProgram(Optional ByVal Model As String = "HAT553", Optional ByVal Cycle As Boolean = True) As Frm_MDI
         ResetState()
         Dim Main As New Frm_MDI(New BQ1(Model))
         Main.Show()
+        If Not Cycle Then Main.Timer1.Stop()
         Pump(100)
         Return Main
     End Function
