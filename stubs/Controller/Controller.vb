@@ -79,7 +79,6 @@ Module Controller
         Dim Body As New List(Of Byte) From {Addr, Func}
         Select Case Func
             Case 1
-                If Value < 1 OrElse Value > 2000 Then Return Fault(Addr, Func, 3)
                 Body.Add(CByte((Value + 7) \ 8))
                 For b As Integer = 0 To (Value + 7) \ 8 - 1
                     Dim Bits As Integer = 0
@@ -89,7 +88,6 @@ Module Controller
                     Body.Add(CByte(Bits))
                 Next
             Case 3
-                If Value < 1 OrElse Value > 125 Then Return Fault(Addr, Func, 3)
                 Body.Add(CByte(2 * Value))
                 For i As Integer = Start To Start + Value - 1
                     Dim Reg As UShort = If(Registers.ContainsKey(i), Registers(i), 0US)
@@ -97,7 +95,6 @@ Module Controller
                     Body.Add(CByte(Reg And &HFF))
                 Next
             Case 5
-                If Value <> &HFF00 AndAlso Value <> 0 Then Return Fault(Addr, Func, 3)
                 Coils(Start) = Value = &HFF00
                 Body = Frame.Take(6).ToList
             Case 6
