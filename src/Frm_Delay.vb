@@ -1,16 +1,16 @@
 Imports NorleNix
 Public Class Frm_Delay
-    ' Under Mono a modal dialog, ReadValue's own message box too, disables and re-enables every
-    ' open form, which raises EnabledChanged again while that message is open: it is not re-entered.
-    Private InEnabledChanged As Boolean
+    ' Under Mono a modal dialog, ReadValue's own message box too, disables the main window and every
+    ' open form, and enables them again when it closes. Only the program's own toggles, which leave
+    ' the main window enabled, reload or store the values; a dialog's would put back old values.
+    Private ByDialog As Boolean
     Private Sub Frm_Delay_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-        If InEnabledChanged Then Exit Sub
-        InEnabledChanged = True
+        If Not Enabled Then ByDialog = Not MdiParent.Enabled
+        If ByDialog Then Exit Sub
         Call Linguister()
         ' Language is applied first. Common.ReadValueFlag then sets the direction: true loads the
         ' controls from the config list, false stores the controls back into it.
         If Common.ReadValueFlag Then Call ReadValue() Else Call WriteValue()
-        InEnabledChanged = False
     End Sub
 
     Private Sub Frm_Delay_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

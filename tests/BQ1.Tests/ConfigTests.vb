@@ -33,6 +33,21 @@ Public Class ConfigTests
     End Sub
 
     <Fact>
+    Public Sub EditAfterAReadSurvivesADialogAndIsSaved()
+        Dim Delay As Frm_Delay = Common.fr
+        BigConfig_1000.ConfigList(0).IndataValue = 15
+        Common.ReadValueFlag = True
+        Common.FromRefresh()
+        Delay.EditConfig_1.CValue = 25
+        Answering(Of InPW)(Sub() Main.PasswordMenu.PerformClick(), Sub(Dialog) Dialog.Cancel.PerformClick())
+        Assert.Equal(25L, Delay.EditConfig_1.CValue)
+        Dim FileName As String = Path.Combine(Folder, "a.hgm")
+        Main.SaveFile(FileName)
+        Assert.Contains("<N0001 Value=""25"" />", File.ReadAllText(FileName))
+        Assert.Equal(25L, Delay.EditConfig_1.CValue)
+    End Sub
+
+    <Fact>
     Public Sub BadFileNamesAndFilesAreRefused()
         Assert.False(Main.Module_.SaveFile(Path.Combine(Folder, "a.txt")))
         Assert.False(File.Exists(Path.Combine(Folder, "a.txt")))
