@@ -3,6 +3,7 @@ Public Class Frm_Delay
     ' Under Mono a modal dialog, ReadValue's own message box too, disables the main window and every
     ' open form, and enables them again when it closes. Only the program's own toggles, which leave
     ' the main window enabled, reload or store the values; a dialog's would put back old values.
+    ' The main window is enabled again before this form, so the disable decides for both toggles.
     Private ByDialog As Boolean
     Private Sub Frm_Delay_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         If Not Enabled Then ByDialog = Not MdiParent.Enabled
