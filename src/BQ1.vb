@@ -3,8 +3,8 @@ Public Class BQ1
 
     Public Sub New(ByVal _Name As String, Optional ByVal ifSetContrName As Boolean = True)
         If ifSetContrName = True Then
+            ContrMonitorName = _Name '设置控制器名称
         End If
-        ContrMonitorName = _Name '设置控制器名称
 
         Initvalue_BQ1.SetInitvalue()                                     '初始化初始化值
         Mod_SersorPoint.Initial_CurvePoint()                             '初始化变送器曲线点
@@ -219,9 +219,14 @@ Public Class BQ1
         Dim node_inputBox As System.Xml.XmlNode = xmlDoc.SelectSingleNode("//" + BigCon.Name)
         If node_inputBox Is Nothing Then Return
 
+        ' Extra children, a missing Value attribute, or a number outside 0 to 65535 throws here,
+        ' before any value is stored, so a bad file leaves every entry as it was.
+        If node_inputBox.ChildNodes.Count > BigCon.ConfigList.Count Then Throw New IndexOutOfRangeException()
         For Each childNode As System.Xml.XmlNode In node_inputBox.ChildNodes
-            ' Children are matched by position, not by their N number. Extra children, a missing
-            ' Value attribute, or a number outside 0 to 65535 throws.
+            Dim Checked As UInt16 = Val(childNode.Attributes("Value").Value)
+        Next
+        For Each childNode As System.Xml.XmlNode In node_inputBox.ChildNodes
+            ' Children are matched by position, not by their N number.
             BigCon.configList(sl).IndataValue = Val(childNode.Attributes("Value").Value)
             sl = sl + 1
         Next

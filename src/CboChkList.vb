@@ -88,6 +88,7 @@ Public Class CboChkList
         Else
             Me.CheckedListBox1.Height = 6 * l_ItemHeight
         End If
+        g.Dispose()
     End Sub
 
     Public Sub HideCheckedListBox()

@@ -184,7 +184,7 @@ Module WorkMain_BQ1
 
                     ' WriteJZData holds the start register in its low 16 bits, and element i goes
                     ' to start + i. &HFFFF entries are skipped unless JZFFFFEnable is set, which
-                    ' applies to one write only.
+                    ' applies to one write only, whether it completes or fails.
                     For i1000 = 0 To UBound(JZDataBuf)
                         If JZDataBuf(i1000) = &HFFFFUS And Not Cmd.JZFFFFEnable Then
 
@@ -192,6 +192,7 @@ Module WorkMain_BQ1
                         ElseIf Not ReadWriteData(ModAddr, 6, CLng(ComCmd.WriteJZData And &HFFFFUL) + i1000, JZDataBuf(i1000), 0, -1, 100) Then
                             WorkNum = 0
                             ComCmd.WriteJZData = 0
+                            Cmd.JZFFFFEnable = False
                             Exit Sub
                         End If
                     Next i1000

@@ -115,7 +115,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAB2.Click
-        ' Only this handler skips the pending-write check before replacing JZDataBuf.
+        If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(3) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
         Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUAB2.Value * Define_BQ1.JZCSData(3) / Define_BQ1.RealTimeData(3))

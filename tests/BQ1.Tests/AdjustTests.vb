@@ -140,6 +140,8 @@ Public Class AdjustTests
         ' Source 2, from register 9003: line CA gives 1500.
         Adjust.NumericUpDownUCA2.Value = 600
         Adjust.ButtonAll2.PerformClick()
+        ' A single set clicked while the batch is still queued leaves the batch as it is.
+        Adjust.ButtonAB2.PerformClick()
         Assert.Equal(9003UI, Common.ComCmd.WriteJZData)
         Assert.Equal(New UShort() {950, 950, 65535, 65535, 65535, 65535, 1100, 1100, 1100}, JZDataBuf)
         Assert.Equal(TooFar, Adjust.Err.GetError(Adjust.NumericUpDownUCA2))

@@ -118,6 +118,18 @@ Public Class SerialTests
         Main.Module_.Main_Cycle()
         Assert.Equal(0UI, Common.ComCmd.WriteJZData)
         Assert.Equal(New UShort() {1100, 1013, 1102}, Registers(9012, 3))
+
+        ' A write that fails on the line takes its all-ones enable with it.
+        Common.Cmd.JZFFFFEnable = True
+        Controller.Stop()
+        Common.ComCmd.WriteJZData = Addr_Adjust_9000 + 12
+        Main.Module_.Main_Cycle()
+        Controller.Start()
+        Controller.Requests()
+        JZDataBuf = New UShort() {1200, 65535}
+        Common.ComCmd.WriteJZData = Addr_Adjust_9000 + 12
+        Main.Module_.Main_Cycle()
+        Assert.Equal(New UShort() {1200, 1013}, Registers(9012, 2))
     End Sub
 
     <Fact>
