@@ -187,12 +187,14 @@ Public Class BQ1
             xmlDoc.Load(FileName)
 
             ' A missing node throws, which the Catch turns into a False result; only the text
-            ' value 1 means True.
+            ' value 1 means True. It is stored only once the configuration has loaded, so a bad
+            ' file changes neither.
             Dim nodeIFWriteContrPassword As System.Xml.XmlNode = xmlDoc.SelectSingleNode("//IFWriteContrPassword")
-            IFWriteContrPassword = IIf(Val(nodeIFWriteContrPassword.InnerText) = 1, True, False)
+            Dim FileWriteContrPassword As Boolean = IIf(Val(nodeIFWriteContrPassword.InnerText) = 1, True, False)
 
 
             LoadBigConfig(BigConfig_1000, xmlDoc)
+            IFWriteContrPassword = FileWriteContrPassword
 
             Try
             Catch ex As Exception
