@@ -1,5 +1,5 @@
 ''' <summary>
-''' The calibration screen (issue 6), opened from the main window's calibration node. The main
+''' The calibration screen, opened from the main window's calibration node. The main
 ''' window's cycle is stopped; each test leaves the coefficients, readings and error flags as the
 ''' cycle would, and ticks the screen's timer by pumping messages.
 ''' </summary>

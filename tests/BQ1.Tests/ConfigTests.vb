@@ -1,4 +1,4 @@
-''' <summary>The configuration file, the password dialog and the bit list (issue 2).</summary>
+''' <summary>The configuration file, the password dialog and the bit list.</summary>
 Public Class ConfigTests
     Implements IDisposable
 

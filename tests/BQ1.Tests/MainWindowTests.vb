@@ -1,4 +1,4 @@
-''' <summary>The main window and the start (issue 4).</summary>
+''' <summary>The main window and the start.</summary>
 Public Class MainWindowTests
     Implements IDisposable
 

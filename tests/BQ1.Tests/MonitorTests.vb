@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The monitor screens (issues 7 and 8): frmWatch and the electricity display, opened from the
+''' The monitor screens: frmWatch and the electricity display, opened from the
 ''' tree, with the data the communication cycle leaves in RealTimeByteData and RealTimeData.
 ''' </summary>
 Public Class MonitorTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The communication cycle against the stand-in for the controller (issue 3): each test runs
+''' The communication cycle against the stand-in for the controller: each test runs
 ''' one step of BQ1.Main_Cycle (the step after WorkNum) with the main window's timer stopped.
 ''' </summary>
 Public Class SerialTests

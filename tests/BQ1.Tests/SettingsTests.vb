@@ -1,4 +1,4 @@
-''' <summary>The module settings screen and its setting rows (issue 5).</summary>
+''' <summary>The module settings screen and its setting rows.</summary>
 Public Class SettingsTests
     Implements IDisposable
 
