@@ -270,7 +270,7 @@ Public Class frmWatch
     ''' Shared by both voltage lamps, and the text is chosen by the sender's name. Any other sender
     ''' gets an empty tooltip.
     ''' </summary>
-    Private Sub PicLed2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseEnter, PicLed2.MouseEnter
+    Private Sub PicLed_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseEnter, PicLed2.MouseEnter
         Dim Str As String = ""
         Select Case sender.name
             Case PicLed1.Name
@@ -280,7 +280,7 @@ Public Class frmWatch
         End Select
         ToolTip1.SetToolTip(sender, Str)
     End Sub
-    Private Sub PicLed4_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseLeave, PicLed2.MouseLeave
+    Private Sub PicLed_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PicLed1.MouseLeave, PicLed2.MouseLeave
         ToolTip1.Hide(sender)
     End Sub
 

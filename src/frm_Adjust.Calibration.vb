@@ -9,7 +9,7 @@ Partial Public Class frm_Adjust
 
 #Region "数据校准Groupbox"
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAB1.Click
+    Private Sub ButtonAB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAB1.Click
         ' A nonzero WriteJZData means a write is still queued. Leaving here keeps JZDataBuf from
         ' being replaced before that write reads it.
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -39,7 +39,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBC1.Click
+    Private Sub ButtonBC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBC1.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(1) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -54,7 +54,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCA1.Click
+    Private Sub ButtonCA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCA1.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(2) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -69,7 +69,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA2.Click
+    Private Sub ButtonA2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(9) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -84,7 +84,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonB2.Click
+    Private Sub ButtonB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonB2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(10) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -99,7 +99,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonC2.Click
+    Private Sub ButtonC2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonC2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(11) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -114,7 +114,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAB2.Click
+    Private Sub ButtonAB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAB2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(3) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -129,7 +129,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBC2.Click
+    Private Sub ButtonBC2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBC2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(4) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -144,7 +144,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCA2.Click
+    Private Sub ButtonCA2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonCA2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(5) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -164,7 +164,7 @@ Partial Public Class frm_Adjust
     ''' does not stop the batch. Its slot gets 65535 and its field gets an error icon, and every
     ''' valid slot is still queued. The write is queued even when every slot ends up as 65535.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll2.Click
+    Private Sub ButtonAll2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(8)
@@ -260,7 +260,7 @@ Partial Public Class frm_Adjust
 
 #Region "电源合闸反馈"
 
-    Private Sub ButtonFB1_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFB1.Click
+    Private Sub ButtonFB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFB1.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(28) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -277,7 +277,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub ButtonFB2_Clic(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFB2.Click
+    Private Sub ButtonFB2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFB2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(29) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
@@ -312,7 +312,7 @@ Partial Public Class frm_Adjust
     ''' Set All for the feedback pair. Slot 0 goes to offset 12 and slot 1 to offset 13, matching
     ''' FB1 and FB2. Bad or unreadable inputs become 65535 in the same way as the data batch.
     ''' </summary>
-    Private Sub ButtonAll1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFBAll.Click
+    Private Sub ButtonFBAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonFBAll.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(1)
@@ -456,7 +456,7 @@ Partial Public Class frm_Adjust
     ''' Restores the second group to 1000 in the same slot layout as Set All. Slots 3-5 keep the
     ''' 65535 filler so offsets 6-8 match what Set All sends.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault2.Click
+    Private Sub ButtonDefault2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault2.Click
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(8)

@@ -168,7 +168,7 @@ Partial Public Class frm_Adjust
     ''' Computes and sends one phase A factor. A non-zero WriteJZData means a write is still
     ''' pending, and every handler refuses to start another until it is back to 0.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA1.Click
+    Private Sub ButtonA1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonA1.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -201,7 +201,7 @@ Partial Public Class frm_Adjust
         SaveXSValue()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonB1.Click
+    Private Sub ButtonB1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonB1.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -219,7 +219,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonC1.Click
+    Private Sub ButtonC1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonC1.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -241,7 +241,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Restores the defaults for the whole block of nine slots, starting at Addr_Adjust_9000.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault1.Click
+    Private Sub ButtonDefault1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonDefault1.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
@@ -272,7 +272,7 @@ Partial Public Class frm_Adjust
     ''' rejected slot does not stop the write. It gets an error icon and 65535, and the other slots
     ''' are still sent.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll1.Click
+    Private Sub ButtonAll1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll1.Click
         If ComCmd.WriteJZData <> 0 Then
             Exit Sub
         End If
