@@ -64,9 +64,9 @@ Public Class frmWatch
             ' Exactly one of bits 13 and 14 in word 0 picks entry 0 or 1. Both set, or neither
             ' set, leaves the label empty.
             If BitState(RealTimeByteData(0), 13) And (Not BitState(RealTimeByteData(0), 14)) Then      '主用优先
-                Label24.Text = CStr(GetDisplayStr(ACMainUse_C, ACMainUse_TW, ACMainUse_E, 0))
+                Label24.Text = GetDisplayStr(ACMainUse_C, ACMainUse_TW, ACMainUse_E, 0)
             ElseIf (Not BitState(RealTimeByteData(0), 13)) And BitState(RealTimeByteData(0), 14) Then
-                Label24.Text = CStr(GetDisplayStr(ACMainUse_C, ACMainUse_TW, ACMainUse_E, 1))
+                Label24.Text = GetDisplayStr(ACMainUse_C, ACMainUse_TW, ACMainUse_E, 1)
             Else
                 Label24.Text = ""
             End If

@@ -23,7 +23,7 @@ Partial Public Class frm_Adjust
         ' nearest whole number with halves going to even. For example, 230 entered, coefficient
         ' 1000 and live 220 give 230 × 1000 / 220 = 1045.45, which becomes 1045. The default
         ' buttons write 1000.
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUAB1.Value * Define_BQ1.JZCSData(0) / Define_BQ1.RealTimeData(0))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUAB1.Value * Define_BQ1.JZCSData(0) / Define_BQ1.RealTimeData(0)
         ' Only factors from 700 to 1300 are queued. Anything else shows a message, queues nothing
         ' and leaves JZDataBuf holding the rejected value.
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
@@ -43,7 +43,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(1) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUBC1.Value * Define_BQ1.JZCSData(1) / Define_BQ1.RealTimeData(1))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUBC1.Value * Define_BQ1.JZCSData(1) / Define_BQ1.RealTimeData(1)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 1 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUBC1, "")
@@ -58,7 +58,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(2) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUCA1.Value * Define_BQ1.JZCSData(2) / Define_BQ1.RealTimeData(2))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUCA1.Value * Define_BQ1.JZCSData(2) / Define_BQ1.RealTimeData(2)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 2 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUCA1, "")
@@ -73,7 +73,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(9) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUA2.Value * Define_BQ1.JZCSData(9) / Define_BQ1.RealTimeData(9))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUA2.Value * Define_BQ1.JZCSData(9) / Define_BQ1.RealTimeData(9)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 9 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUA2, "")
@@ -88,7 +88,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(10) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUB2.Value * Define_BQ1.JZCSData(10) / Define_BQ1.RealTimeData(10))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUB2.Value * Define_BQ1.JZCSData(10) / Define_BQ1.RealTimeData(10)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 10 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUB2, "")
@@ -103,7 +103,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(11) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUC2.Value * Define_BQ1.JZCSData(11) / Define_BQ1.RealTimeData(11))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUC2.Value * Define_BQ1.JZCSData(11) / Define_BQ1.RealTimeData(11)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 11 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUC2, "")
@@ -118,7 +118,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(3) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUAB2.Value * Define_BQ1.JZCSData(3) / Define_BQ1.RealTimeData(3))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUAB2.Value * Define_BQ1.JZCSData(3) / Define_BQ1.RealTimeData(3)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 3 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUAB2, "")
@@ -133,7 +133,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(4) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUBC2.Value * Define_BQ1.JZCSData(4) / Define_BQ1.RealTimeData(4))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUBC2.Value * Define_BQ1.JZCSData(4) / Define_BQ1.RealTimeData(4)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 4 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUBC2, "")
@@ -148,7 +148,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(5) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUCA2.Value * Define_BQ1.JZCSData(5) / Define_BQ1.RealTimeData(5))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUCA2.Value * Define_BQ1.JZCSData(5) / Define_BQ1.RealTimeData(5)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 5 + Addr_Adjust_9000
             Err.SetError(NumericUpDownUCA2, "")
@@ -173,7 +173,7 @@ Partial Public Class frm_Adjust
             ' same filler for slots 3-5.
             Define_BQ1.JZDataBuf(6) = 65535
         Else
-            Define_BQ1.JZDataBuf(6) = Convert.ToInt64(Me.NumericUpDownUA2.Value * Define_BQ1.JZCSData(9) / Define_BQ1.RealTimeData(9))
+            Define_BQ1.JZDataBuf(6) = Me.NumericUpDownUA2.Value * Define_BQ1.JZCSData(9) / Define_BQ1.RealTimeData(9)
             If Define_BQ1.JZDataBuf(6) >= 700 And Define_BQ1.JZDataBuf(6) <= 1300 Then
                 Err.SetError(NumericUpDownUA2, "")
             Else
@@ -187,7 +187,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(10) = 0 Then
             Define_BQ1.JZDataBuf(7) = 65535
         Else
-            Define_BQ1.JZDataBuf(7) = Convert.ToInt64(Me.NumericUpDownUB2.Value * Define_BQ1.JZCSData(10) / Define_BQ1.RealTimeData(10))
+            Define_BQ1.JZDataBuf(7) = Me.NumericUpDownUB2.Value * Define_BQ1.JZCSData(10) / Define_BQ1.RealTimeData(10)
             If Define_BQ1.JZDataBuf(7) >= 700 And Define_BQ1.JZDataBuf(7) <= 1300 Then
                 Err.SetError(NumericUpDownUB2, "")
             Else
@@ -199,7 +199,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(11) = 0 Then
             Define_BQ1.JZDataBuf(8) = 65535
         Else
-            Define_BQ1.JZDataBuf(8) = Convert.ToInt64(Me.NumericUpDownUC2.Value * Define_BQ1.JZCSData(11) / Define_BQ1.RealTimeData(11))
+            Define_BQ1.JZDataBuf(8) = Me.NumericUpDownUC2.Value * Define_BQ1.JZCSData(11) / Define_BQ1.RealTimeData(11)
             If Define_BQ1.JZDataBuf(8) >= 700 And Define_BQ1.JZDataBuf(8) <= 1300 Then
                 Err.SetError(NumericUpDownUC2, "")
             Else
@@ -215,7 +215,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(3) = 0 Then
             Define_BQ1.JZDataBuf(0) = 65535
         Else
-            Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownUAB2.Value * Define_BQ1.JZCSData(3) / Define_BQ1.RealTimeData(3))
+            Define_BQ1.JZDataBuf(0) = Me.NumericUpDownUAB2.Value * Define_BQ1.JZCSData(3) / Define_BQ1.RealTimeData(3)
             If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDownUAB2, "")
             Else
@@ -227,7 +227,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(4) = 0 Then
             Define_BQ1.JZDataBuf(1) = 65535
         Else
-            Define_BQ1.JZDataBuf(1) = Convert.ToInt64(Me.NumericUpDownUBC2.Value * Define_BQ1.JZCSData(4) / Define_BQ1.RealTimeData(4))
+            Define_BQ1.JZDataBuf(1) = Me.NumericUpDownUBC2.Value * Define_BQ1.JZCSData(4) / Define_BQ1.RealTimeData(4)
             If Define_BQ1.JZDataBuf(1) >= 700 And Define_BQ1.JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDownUBC2, "")
             Else
@@ -239,7 +239,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(5) = 0 Then
             Define_BQ1.JZDataBuf(2) = 65535
         Else
-            Define_BQ1.JZDataBuf(2) = Convert.ToInt64(Me.NumericUpDownUCA2.Value * Define_BQ1.JZCSData(5) / Define_BQ1.RealTimeData(5))
+            Define_BQ1.JZDataBuf(2) = Me.NumericUpDownUCA2.Value * Define_BQ1.JZCSData(5) / Define_BQ1.RealTimeData(5)
             If Define_BQ1.JZDataBuf(2) >= 700 And Define_BQ1.JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDownUCA2, "")
             Else
@@ -266,7 +266,7 @@ Partial Public Class frm_Adjust
         ReDim Define_BQ1.JZDataBuf(0)
         ' The live feedback readings sit at RealTimeData 28 and 29, while their coefficients and
         ' write offsets are 12 and 13. The indices differ on purpose and must not be aligned.
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownFB1.Value * Define_BQ1.JZCSData(12) / Define_BQ1.RealTimeData(28))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownFB1.Value * Define_BQ1.JZCSData(12) / Define_BQ1.RealTimeData(28)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 12 + Addr_Adjust_9000
             Err.SetError(NumericUpDownFB1, "")
@@ -281,7 +281,7 @@ Partial Public Class frm_Adjust
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_BQ1.RealTimeData(29) = 0 Or Common.JZCSFlag = False Then Exit Sub
         ReDim Define_BQ1.JZDataBuf(0)
-        Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownFB2.Value * Define_BQ1.JZCSData(13) / Define_BQ1.RealTimeData(29))
+        Define_BQ1.JZDataBuf(0) = Me.NumericUpDownFB2.Value * Define_BQ1.JZCSData(13) / Define_BQ1.RealTimeData(29)
         If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
             Common.ComCmd.WriteJZData = 13 + Addr_Adjust_9000
             Err.SetError(NumericUpDownFB2, "")
@@ -319,7 +319,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(28) = 0 Then
             Define_BQ1.JZDataBuf(0) = 65535
         Else
-            Define_BQ1.JZDataBuf(0) = Convert.ToInt64(Me.NumericUpDownFB1.Value * Define_BQ1.JZCSData(12) / Define_BQ1.RealTimeData(28))
+            Define_BQ1.JZDataBuf(0) = Me.NumericUpDownFB1.Value * Define_BQ1.JZCSData(12) / Define_BQ1.RealTimeData(28)
             If Define_BQ1.JZDataBuf(0) >= 700 And Define_BQ1.JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDownFB1, "")
             Else
@@ -332,7 +332,7 @@ Partial Public Class frm_Adjust
         If Define_BQ1.RealTimeData(29) = 0 Then
             Define_BQ1.JZDataBuf(1) = 65535
         Else
-            Define_BQ1.JZDataBuf(1) = Convert.ToInt64(Me.NumericUpDownFB2.Value * Define_BQ1.JZCSData(13) / Define_BQ1.RealTimeData(29))
+            Define_BQ1.JZDataBuf(1) = Me.NumericUpDownFB2.Value * Define_BQ1.JZCSData(13) / Define_BQ1.RealTimeData(29)
             If Define_BQ1.JZDataBuf(1) >= 700 And Define_BQ1.JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDownFB2, "")
             Else
