@@ -272,8 +272,6 @@ Module WorkMain_BQ1
     '读取固定配置
     Public Function ReadModConfig(Optional ByVal WriteConfigNow As Boolean = False) As Boolean
 
-        Dim Flag As Boolean '设置成功标识
-        Flag = False
         ProgressBarShow(5)
         If WriteConfigNow Then
             ExitButtonShow(True)
@@ -293,10 +291,7 @@ Module WorkMain_BQ1
         End If
 
         '设置完成
-        Flag = True
-
-
-        Return Flag
+        Return True
     End Function
     Public Function ReadMonitorConfig() As Boolean
         If Not BigConfig_1000.ReadModValue() Then
