@@ -196,10 +196,6 @@ Public Class BQ1
             LoadBigConfig(BigConfig_1000, xmlDoc)
             IFWriteContrPassword = FileWriteContrPassword
 
-            Try
-            Catch ex As Exception
-            End Try
-
             ' Values already changed by LoadBigConfig stay changed even if a later step fails.
             ReadValueFlag = True        '读取所有值
             fr.Enabled = False
