@@ -301,7 +301,7 @@ Partial Public Class frm_Adjust
         ReDim Define_BQ1.JZDataBuf(1)
         Define_BQ1.JZDataBuf(0) = 1000
         Define_BQ1.JZDataBuf(1) = 1000
-        Common.ComCmd.WriteJZData = 0 + Addr_Adjust_9000 + 12
+        Common.ComCmd.WriteJZData = 12 + Addr_Adjust_9000
 
         ' ErrorProvider.Clear removes every error icon on the form, including those from the data
         ' calibration group.
@@ -341,7 +341,7 @@ Partial Public Class frm_Adjust
                 Define_BQ1.JZDataBuf(1) = 65535
             End If
         End If
-        Common.ComCmd.WriteJZData = 0 + Addr_Adjust_9000 + 12
+        Common.ComCmd.WriteJZData = 12 + Addr_Adjust_9000
     End Sub
 
 #End Region

@@ -261,7 +261,7 @@ Partial Public Class frm_Adjust
         JZDataBuf(8) = 1000
 
         ' WriteJZData is set only after all nine slots are filled.
-        ComCmd.WriteJZData = 0 + Addr_Adjust_9000 + 0
+        ComCmd.WriteJZData = 0 + Addr_Adjust_9000
         ' The defaults replace every computed factor, so all the error icons are cleared together.
         Err.Clear()
 
@@ -359,7 +359,7 @@ Partial Public Class frm_Adjust
         End If
 
         ' This writes the whole nine-slot block from offset 0, the same as the default button.
-        ComCmd.WriteJZData = 0 + Addr_Adjust_9000 + 0
+        ComCmd.WriteJZData = 0 + Addr_Adjust_9000
     End Sub
 
 End Class
